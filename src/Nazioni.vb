@@ -51,7 +51,7 @@ Public Class Nazioni
           strQuery &= " ORDER BY " & Sort
 
 
-        Dim ObjDB As New RentaRo.MSSqlServer
+        Dim ObjDB As New TPSqlServer.MSSqlServer
         Dim dtResult As DataTable
 
         dtResult = ObjDB.GetDataTable(strQuery _
@@ -85,10 +85,10 @@ Public Class Nazioni
 #End Region
 
 #Region "Constructor"
-    Public Sub New(DBParams As RentaRo.MSSqlServer.DBParameters _
+    Public Sub New(DBParams As TPSqlServer.MSSqlServer.DBParameters _
                    , Lingua As Enumerati.CodLingua)
 
-        Dim ObjDB As New RentaRo.MSSqlServer
+        Dim ObjDB As New TPSqlServer.MSSqlServer
 
         _DBConn = ObjDB.OpenDBConn(DBParams, 400, 120)
 
