@@ -12,8 +12,8 @@ Public Class MSSqlServer
     ''' <summary>Host and port, as "host,port".</summary>
     Public Property Server As String
     Public Property Database As String
-    Public Property User As String
-    Public Property Password As String
+    Public Property User As String = String.Empty
+    Public Property Password As String = String.Empty
   End Class
 
   ''' <summary>
