@@ -25,7 +25,6 @@ Public Class Log
   Public Shared Sub WriteLog(Level As LevelType, Logger As LoggerType, Message As String, Ex As Exception, Extra As Object)
     Try
       Dim strText As String = If(Message, If(Ex Is Nothing, String.Empty, Ex.ToString()))
-      If Extra IsNot Nothing Then strText &= " " & Extra.ToString()
       SyncLock _Lock
         File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Logger.ToString() & ".log"),
                            String.Format("{0:yyyy-MM-dd HH:mm:ss} {1} {2}{3}", Now, Level, strText.Replace(vbCrLf, " | ").Replace(vbLf, " | "), vbLf))
