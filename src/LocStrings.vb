@@ -1015,8 +1015,9 @@ Public Class LocStrings
 
 #Region "New(), Dispose()"
   ''' <summary>
-  ''' Opens the connection and loads all texts and widths for Lingua. Nothing here catches, so an
-  ''' exception from opening or loading reaches the caller and no instance is returned.
+  ''' Opens the connection and loads all texts and widths for Lingua. An exception from opening or
+  ''' loading reaches the caller and no instance is returned; a failed load closes the connection
+  ''' first.
   ''' </summary>
   Sub New(DBParams As TPSqlServer.MSSqlServer.DBParameters, Lingua As Enumerati.CodLingua)
 
@@ -1029,7 +1030,12 @@ Public Class LocStrings
 
     ' All texts are read here: construction costs two queries, and every later lookup is in
     ' memory.
-    InitList()
+    Try
+      InitList()
+    Catch
+      _DBConn.Dispose()
+      Throw
+    End Try
 
   End Sub
 
@@ -1041,7 +1047,7 @@ Public Class LocStrings
     ' disposedValue makes repeated Dispose calls do nothing.
     If Not Me.disposedValue Then
       If disposing Then
-        If _DBConn.State = ConnectionState.Open Then
+        If _DBConn IsNot Nothing Then
           _DBConn.Close()
           _DBConn.Dispose()
           _DBConn = Nothing
