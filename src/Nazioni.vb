@@ -92,9 +92,14 @@ Public Class Nazioni
 
         _DBConn = ObjDB.OpenDBConn(DBParams, 400, 120)
 
-        _dtNazioni = ItemList(Nothing _
-                             , Nothing _
-                             , Nothing)
+        Try
+            _dtNazioni = ItemList(Nothing _
+                                 , Nothing _
+                                 , Nothing)
+        Catch
+            _DBConn.Dispose()
+            Throw
+        End Try
 
     End Sub
 #End Region
@@ -107,7 +112,7 @@ Public Class Nazioni
     Protected Overridable Sub Dispose(disposing As Boolean)
         If Not Me.disposedValue Then
             If disposing Then
-                If _DBConn.State = ConnectionState.Open Then
+                If _DBConn IsNot Nothing Then
                     _DBConn.Close()
                     _DBConn.Dispose()
                     _DBConn = Nothing
