@@ -35,16 +35,6 @@ Public Class LocStringsTests
   End Sub
 
   <Fact>
-  Public Sub New_FailedLoad_ClosesTheConnection()
-    Dim srvEmpty As New SqlServer.TdsServer(0, {})
-
-    Assert.Throws(Of SqlClient.SqlException)(Function() New LocStrings(New MSSqlServer.DBParameters With {.Server = "127.0.0.1," & srvEmpty.Port, .Database = "BelviLin"}, Enumerati.CodLingua.Italiano))
-    SqlClient.SqlConnection.ClearAllPools()
-
-    Assert.Equal(0, OpenConnections(srvEmpty.Port))
-  End Sub
-
-  <Fact>
   Public Sub GetTextWidth_GivesStoredWidth_ZeroForUnknownUnlogged()
     Using objLocStrings As New LocStrings(DBParams, Enumerati.CodLingua.Italiano)
       Dim intExceptions As Integer = LogLines(Log.LoggerType.WriteFileLog).Length

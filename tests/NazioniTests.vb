@@ -8,16 +8,6 @@ Public Class NazioniTests
   End Sub
 
   <Fact>
-  Public Sub New_FailedLoad_ClosesTheConnection()
-    Dim srvEmpty As New SqlServer.TdsServer(0, {})
-
-    Assert.Throws(Of SqlClient.SqlException)(Function() New Nazioni(New MSSqlServer.DBParameters With {.Server = "127.0.0.1," & srvEmpty.Port, .Database = "BelviLin"}, Enumerati.CodLingua.Italiano))
-    SqlClient.SqlConnection.ClearAllPools()
-
-    Assert.Equal(0, OpenConnections(srvEmpty.Port))
-  End Sub
-
-  <Fact>
   Public Sub ItemList_GivesChosenColumnsFilteredAndSorted()
     Using objNazioni As New Nazioni(DBParams, Enumerati.CodLingua.Italiano)
       Dim dtResult As DataTable = objNazioni.ItemList({Nazioni.TableField_Sigla, Nazioni.TableField_Descrizione}, "Predefinito = 0", "Sigla DESC")

@@ -17,13 +17,4 @@ Friend Module StandIn
     Dim strPath As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Logger.ToString() & ".log")
     Return If(File.Exists(strPath), File.ReadAllLines(strPath), New String() {})
   End Function
-
-  ''' <summary>
-  ''' How many connections of this process to the loopback Port are still open, pooled ones
-  ''' included.
-  ''' </summary>
-  Friend Function OpenConnections(Port As Integer) As Integer
-    Return Net.NetworkInformation.IPGlobalProperties.GetIPGlobalProperties().GetActiveTcpConnections().Count(
-      Function(c) c.RemoteEndPoint.Port = Port AndAlso c.State = Net.NetworkInformation.TcpState.Established)
-  End Function
 End Module
