@@ -927,9 +927,9 @@ Public Class LocStrings
   ''' constructor does before calling it.
   ''' </summary>
   Private Sub InitList()
-    Dim objLocStringsDB As MSSQLServer
+    Dim objLocStringsDB As MSSqlServer
 
-    objLocStringsDB = New MSSQLServer()
+    objLocStringsDB = New MSSqlServer()
 
     ' Loads every Codice/Testo pair of the instance language in one query. GetText reads only this
     ' table afterwards, so texts changed in the database after construction are not seen by this
